@@ -1350,7 +1350,11 @@ Module ModuloPesciolini
         Caso = MioRandom.Next(2)
         Select Case Caso
             Case 0
-                NumeroEsatto = 3
+                If temp1 > temp2 Then
+                    NumeroEsatto = 1
+                Else
+                    NumeroEsatto = 2
+                End If
                 With FormEs01.LabelConsegna
                     .Text &= "Quali sono in numero maggiore? "
                 End With
