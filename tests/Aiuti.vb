@@ -21,10 +21,11 @@ Module Aiuti
     End Function
 
     ''' <summary>
-    ''' Answers right until a problem shows the wanted panel.
+    ''' Answers right until a problem shows the wanted panel. Every problem shows one panel.
     ''' </summary>
     Public Sub Raggiungi(ByVal Es As FormEs01, ByVal Pannello As Panel)
         For Tentativo As Integer = 1 To 2000
+            Assert.Single({Es.PanelNumero, Es.PanelDuePulsanti, Es.PanelTrePulsanti}.Where(Function(P) P.Visible))
             If Pannello.Visible Then Exit Sub
             If Es.PanelNumero.Visible Then
                 Es.TextBoxNumero.Text = CStr(NumeroEsatto)

@@ -1,8 +1,8 @@
 Public Class ProvaEsercizio
 
     Public Sub New()
+        ' Many answers are given on the way to a problem of the wanted kind: no sound for them.
         Programma.MySettings.Default.SuoniRinforzo = False
-        Programma.MySettings.Default.MinuscoloMaiuscoloCorsivo = 0
     End Sub
 
     ''' <summary>
