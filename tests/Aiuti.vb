@@ -21,17 +21,24 @@ Module Aiuti
     End Function
 
     ''' <summary>
+    ''' The one answer panel that the problem shows; fails unless exactly one is visible.
+    ''' </summary>
+    Public Function PannelloVisibile(ByVal Es As FormEs01) As Panel
+        Return Assert.Single({Es.PanelNumero, Es.PanelDuePulsanti, Es.PanelTrePulsanti}.Where(Function(P) P.Visible))
+    End Function
+
+    ''' <summary>
     ''' Answers right until a problem shows the wanted panel. Every problem shows one panel.
     ''' </summary>
     Public Sub Raggiungi(ByVal Es As FormEs01, ByVal Pannello As Panel)
         For Tentativo As Integer = 1 To 2000
-            Assert.Single({Es.PanelNumero, Es.PanelDuePulsanti, Es.PanelTrePulsanti}.Where(Function(P) P.Visible))
-            If Pannello.Visible Then Exit Sub
-            If Es.PanelNumero.Visible Then
+            Dim Visibile As Panel = PannelloVisibile(Es)
+            If Visibile Is Pannello Then Exit Sub
+            If Visibile Is Es.PanelNumero Then
                 Es.TextBoxNumero.Text = CStr(NumeroEsatto)
                 Es.ButtonConferma.PerformClick()
             Else
-                PulsantiDi(Es, If(Es.PanelDuePulsanti.Visible, Es.PanelDuePulsanti, Es.PanelTrePulsanti))(NumeroEsatto - 1).PerformClick()
+                PulsantiDi(Es, Visibile)(NumeroEsatto - 1).PerformClick()
             End If
         Next
         Assert.True(Pannello.Visible)

@@ -19,7 +19,7 @@ Public Class ProvaAvvio
         ' The numbers of the story are written in words.
         Assert.NotEqual("", Es.LabelConsegna.Text)
         Assert.DoesNotMatch("\d", Es.LabelConsegna.Text)
-        Assert.Single({Es.PanelNumero, Es.PanelDuePulsanti, Es.PanelTrePulsanti}.Where(Function(P) P.Visible))
+        PannelloVisibile(Es)
         Es.Close()
     End Sub
 
