@@ -1,5 +1,6 @@
 ' Stand-in for clsSuoni of LibIvana, the outside library that plays the program's sounds, which
-' can't be had here. It hands the work to System.Media.SoundPlayer.
+' can't be had here. It hands the work to System.Media.SoundPlayer, with the program's Windows
+' paths (suoni\si.wav) turned to this machine's separator.
 Namespace LibIvana
 
     Public Class clsSuoni
@@ -15,7 +16,7 @@ Namespace LibIvana
         ''' Plays FileName without blocking the window.
         ''' </summary>
         Public Sub Play()
-            Lettore.SoundLocation = FileName
+            Lettore.SoundLocation = FileName.Replace("\"c, IO.Path.DirectorySeparatorChar)
             Lettore.Play()
         End Sub
 

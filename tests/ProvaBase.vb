@@ -6,10 +6,12 @@ Public Class ProvaBase
     <Fact>
     Public Sub SuonoSiSuonaIlFileDelleImpostazioniSoloConSuoniRinforzo()
         ' A named pipe tells when the sound player opens it: a writer's open waits for a reader.
-        Dim Tubo As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".wav")
+        ' The setting names it as the shipped defaults do, relative and with a backslash.
+        Dim Nome As String = Guid.NewGuid().ToString("N") & ".wav"
+        Dim Tubo As String = IO.Path.Combine(IO.Directory.CreateDirectory("suoni").FullName, Nome)
         Process.Start("mkfifo", Tubo).WaitForExit()
         Dim Scrittore As Process = Process.Start("sh", "-c "": > " & Tubo & """")
-        Programma.MySettings.Default.SuoniRinforzoSi = Tubo
+        Programma.MySettings.Default.SuoniRinforzoSi = "suoni\" & Nome
         Try
             Programma.MySettings.Default.SuoniRinforzo = False
             SuonoSi()
