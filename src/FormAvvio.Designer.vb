@@ -52,7 +52,7 @@ Partial Class FormAvvio
         Me.ButtonPesciolini3.Name = "ButtonPesciolini3"
         Me.ButtonPesciolini3.Size = New System.Drawing.Size(400, 50)
         Me.ButtonPesciolini3.TabIndex = 2
-        Me.ButtonPesciolini3.Text = "Pesciolini 3: problemi da 1 a 30"
+        Me.ButtonPesciolini3.Text = "Pesciolini 3: problemi da 61 a 90"
         Me.ButtonPesciolini3.UseVisualStyleBackColor = True
         '
         'ButtonPesciolini4

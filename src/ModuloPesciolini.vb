@@ -39,7 +39,7 @@ Module ModuloPesciolini
         CaricaProblema(Caso)
     End Sub
     ''' <summary>
-    ''' Picks one of problems 1 to 30, the same range as Pesciolini1.
+    ''' Picks one of problems 61 to 90.
     ''' </summary>
     Public Sub Pesciolini3()
         Dim Caso As Integer
@@ -47,7 +47,7 @@ Module ModuloPesciolini
 
         RicavaStringheColori()
 
-        Caso = MioRandom.Next(1, 31)
+        Caso = MioRandom.Next(61, 91)
 
         CaricaProblema(Caso)
     End Sub

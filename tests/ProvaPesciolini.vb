@@ -22,4 +22,17 @@ Public Class ProvaPesciolini
         Assert.Fail("No problem 37 asking for the larger count was drawn.")
     End Sub
 
+    <Fact>
+    Public Sub IlTerzoInsiemeHaIProblemiDa61a90()
+        ' Problems 61 to 90 all ask for a number; of 1 to 30 only three do.
+        Programma.MySettings.Default.SuoniRinforzo = False
+        Dim Es As FormEs01 = Apri(3)
+        For Problema As Integer = 1 To 20
+            Assert.Same(Es.PanelNumero, PannelloVisibile(Es))
+            Es.TextBoxNumero.Text = CStr(NumeroEsatto)
+            Es.ButtonConferma.PerformClick()
+        Next
+        Es.Close()
+    End Sub
+
 End Class
