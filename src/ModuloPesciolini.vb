@@ -414,14 +414,13 @@ Module ModuloPesciolini
     ''' StrTmp(4) are not.
     ''' </summary>
     Private Sub Pesciolini06()
-        Dim Caso, Caso2, Caso3 As Integer
+        Dim Caso, Caso2 As Integer
 
 
         With FormEs01.LabelConsegna
             .Text = "Nell'acquario di Luca ci sono sia" & StrTmp(1) & " sia" & StrTmp(2) & ", ma non ci sono nè" & StrTmp(3) & " nè" & StrTmp(4) & ". "
         End With
 
-        Caso3 = MioRandom.Next(3)
         Caso = MioRandom.Next(2)
         Caso2 = MioRandom.Next(2)
 
@@ -459,14 +458,13 @@ Module ModuloPesciolini
     ''' answered NO.
     ''' </summary>
     Private Sub Pesciolini07()
-        Dim Caso, Caso2, Caso3 As Integer
+        Dim Caso, Caso2 As Integer
 
         FormEs01.LabelConsegna.Text = "Luca ha regalato a Carla tutti i suoi" & StrTmp(1) & ". "
         With FormEs01.LabelConsegna
             .Text &= "Carla in cambio gli ha dato i suoi" & StrTmp(2) & ". "
         End With
 
-        Caso3 = MioRandom.Next(3)
         Caso = MioRandom.Next(2)
         Caso2 = MioRandom.Next(2)
 
@@ -960,7 +958,6 @@ Module ModuloPesciolini
     ''' here.
     ''' </summary>
     Private Sub Pesciolini24()
-        Dim Caso As Integer
         With FormEs01.LabelConsegna
             .Text = "Dietro ai sassi sono nascosti i " & StrTmp(1) & ". Poi escono. "
         End With
@@ -970,7 +967,6 @@ Module ModuloPesciolini
         With FormEs01.LabelConsegna
             .Text &= "Quali pesci sono ora dietro ai sassi? "
         End With
-        Caso = MioRandom.Next(2)
         NumeroEsatto = 1
         MostraPanelDuePulsanti(StrTmp(2), StrTmp(1))
     End Sub
@@ -978,7 +974,6 @@ Module ModuloPesciolini
     ''' Same story, with StrTmp(2) as the second button.
     ''' </summary>
     Private Sub Pesciolini25()
-        Dim Caso As Integer
         With FormEs01.LabelConsegna
             .Text = "Dietro ai sassi sono nascosti i " & StrTmp(1) & ". Poi escono. "
         End With
@@ -988,7 +983,6 @@ Module ModuloPesciolini
         With FormEs01.LabelConsegna
             .Text &= "Quali pesci sono ora dietro ai sassi? "
         End With
-        Caso = MioRandom.Next(2)
         NumeroEsatto = 2
         MostraPanelDuePulsanti(StrTmp(1), StrTmp(2))
     End Sub
@@ -1482,11 +1476,6 @@ Module ModuloPesciolini
     ''' uguali".
     ''' </summary>
     Private Sub Pesciolini40()
-        Dim temp1 As Integer
-
-        temp1 = MioRandom.Next(2, NumeroMassimo / 2 + 1)
-        temp1 = temp1 * 2
-
         FormEs01.LabelConsegna.Text = "Nell'acquario di Luca ci sono alcuni pesci. "
 
         With FormEs01.LabelConsegna
@@ -1630,11 +1619,6 @@ Module ModuloPesciolini
     ''' Half and half, so the answer is "sono tanti uguali", button 3.
     ''' </summary>
     Private Sub Pesciolini48()
-        Dim temp1 As Integer
-
-        temp1 = MioRandom.Next(2, NumeroMassimo / 2 + 1)
-        temp1 = temp1 * 2
-
         With FormEs01.LabelConsegna
             .Text = "Nell'acquario di Luca la metà dei pesci sono " & StrTmp(1).Replace("pesci", "") & " e gli altri sono " & StrTmp(2).Replace("pesci", "") & ". "
         End With
