@@ -98,8 +98,7 @@ Module ModuloBase
                 DimensioneFont = DimensioneFont + 4
         End Select
 
-        Dim FontTmp As New System.Drawing.Font(Famiglia, DimensioneFont, FontStyle.Regular)
-        Return FontTmp
+        Return New System.Drawing.Font(Famiglia, DimensioneFont, FontStyle.Regular)
 
     End Function
 
